@@ -7,17 +7,50 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class laundry_uniformwashingvendorlist_aspx
         Inherits Global.Laundry_UniformWashingVendorList
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
-        Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
+
+        Private Const HeadScript As String = "
+    <script type=""text/javascript"">
+        // Fits the list's area to the window.
+        function resizeDiv() {
+            var list = document.getElementById('divRpt');
+            if (list) {
+                list.style.overflow = 'auto';
+                list.style.height = Math.max(window.innerHeight - list.getBoundingClientRect().top - 20, 100) + 'px';
+            }
+        }
+
+        // Doc# takes digits only.
+        function NumbersOnly(e) {
+            var key = e.which || e.keyCode;
+            return key < 32 || (key >= 48 && key <= 57);
+        }
+
+        // Opens the laundry module's entry screen for the document.
+        function EditUniformWashing(docNo, transType, itemType) {
+            window.location.href = 'UniformWashingVendor.aspx?DocNo=' + encodeURIComponent(docNo) +
+                '&TransType=' + encodeURIComponent(transType) + '&ItemType=' + encodeURIComponent(itemType);
+        }
+
+        // A search always uses the hidden range, so it follows what is typed or picked into the visible one.
+        // The listeners sit on the document, so they outlive the UpdatePanel's partial updates.
+        function followRange(e) {
+            var hidden = { txtFRMdate: 'hidFrmDate', txtTOdate: 'hidToDate' }[e.target.id];
+            if (hidden) document.getElementById(hidden).value = e.target.value;
+        }
+        document.addEventListener('input', followRange);
+        document.addEventListener('change', followRange);
+    </script>
+"
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Public Sub New()
             MyBase.New()
             Me.AppRelativeVirtualPath = "~/Laundry/UniformWashingVendorList.aspx"
             If Not __initialized Then
-                __stringResource = Me.ReadStringResource()
                 Dim dependencies(7) As String
                 dependencies(0) = "~/Laundry/UniformWashingVendorList.aspx"
                 dependencies(1) = "~/Laundry/LaundyHome.master"
@@ -42,7 +75,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControlContent1(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 16105, True))
+            parser.AddParsedSubObject(New LiteralControl(HeadScript))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -140,7 +173,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                "))
             Dim searchDateButton As HtmlInputButton = Me.__BuildControlbtnSearchDate()
             parser.AddParsedSubObject(searchDateButton)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(16105, 296, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
             Return ctl
         End Function
 
@@ -157,7 +190,7 @@ Namespace ASP
         Private Function __BuildControl__control7() As HtmlTableCell
             Dim ctl As HtmlTableCell = New HtmlTableCell("td")
             Dim parser As IParserAccessor = CType(ctl, IParserAccessor)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(16401, 344, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
             Return ctl
         End Function
 
@@ -323,7 +356,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control10(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(16745, 3462, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                            <table id=""tblList"" style=""width: 100%;"">" & vbCrLf & "                                                                <tr class=""TableHeader"">" & vbCrLf & "                                                                    <th>Doc#</th><th>Vendor</th><th>Type</th><th>No. of Items</th><th>Quantity</th><th>Rate To Be Paid</th><th>Rate Eligible</th><th>Reference Date</th><th>Entry Date</th><th></th>" & vbCrLf & "                                                                </tr>"))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -442,7 +475,7 @@ Namespace ASP
         Private Function __BuildControl__control9() As HtmlTableCell
             Dim ctl As HtmlTableCell = New HtmlTableCell("td")
             Dim parser As IParserAccessor = CType(ctl, IParserAccessor)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(20207, 288, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             Dim docNoSearch As HtmlInputText = Me.__BuildControltxtDocNoSearch()
             parser.AddParsedSubObject(docNoSearch)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
@@ -469,7 +502,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             Dim initField As HtmlInputHidden = Me.__BuildControlTxtInit()
             parser.AddParsedSubObject(initField)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(20495, 487, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                <table style=""width: 100%;"">" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td>" & vbCrLf & "                                            <div>" & vbCrLf & "                                                "))
             Dim listDiv As HtmlGenericControl = Me.__BuildControldivRpt()
             parser.AddParsedSubObject(listDiv)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                "))
@@ -507,7 +540,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            <div id=""DivDashBoardOP"" class=""LGShadow"" style=""width: 99%;box-sizing:border-box; "">" & vbCrLf & "                <h1>" & vbCrLf & "                    "))
             Dim headerTable As HtmlTable = Me.__BuildControlTable1()
             parser.AddParsedSubObject(headerTable)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(20982, 633, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                </h1>" & vbCrLf & "                <div>" & vbCrLf & "                    <table style=""width: 100%;"">" & vbCrLf & "                        "))
             Dim searchRow As HtmlTableRow = Me.__BuildControlSearchROW()
             parser.AddParsedSubObject(searchRow)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    </table>" & vbCrLf & "                   </div>" & vbCrLf & "            </div>" & vbCrLf & "        "))
@@ -548,7 +581,6 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
-            Me.SetStringResourcePointer(__stringResource, 0)
             Me.__BuildControlTree(Me)
             Me.AddWrappedFileDependencies(__fileDependencies)
             Me.Request.ValidateInput()
