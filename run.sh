@@ -19,6 +19,10 @@ if [ ${#missing[@]} -gt 0 ]; then
     DEBIAN_FRONTEND=noninteractive apt-get install -y "${missing[@]}"
 fi
 
+# The server runs as postgres, so its data stays where that user can reach it.
+PGDATA=/tmp/laundry-pgdata-$PGPORT
+PGBIN=$(ls -d /usr/lib/postgresql/*/bin | sort -V | tail -n 1)
+
 dotnet build "$ROOT/src/App.vbproj"
 dotnet build "$ROOT/stubs/SignIn/SignIn.vbproj"
 
@@ -26,18 +30,16 @@ pids=()
 stop() {
     trap - EXIT INT TERM
     [ ${#pids[@]} -gt 0 ] && kill "${pids[@]}" 2>/dev/null || true
-    [ -f "$RUN/pgdata/postmaster.pid" ] && su postgres -c "$PGBIN/pg_ctl -D '$RUN/pgdata' -m fast stop" >/dev/null || true
+    [ -f "$PGDATA/postmaster.pid" ] && su postgres -c "$PGBIN/pg_ctl -D '$PGDATA' -m fast stop" >/dev/null || true
 }
 trap stop EXIT INT TERM
 
 mkdir -p "$RUN"
-PGBIN=$(ls -d /usr/lib/postgresql/*/bin | sort -V | tail -n 1)
-if [ ! -f "$RUN/pgdata/PG_VERSION" ]; then
-    install -d -o postgres -g postgres "$RUN/pgdata"
-    su postgres -c "$PGBIN/initdb -D '$RUN/pgdata' --auth=trust -U postgres" >/dev/null
+if [ ! -f "$PGDATA/PG_VERSION" ]; then
+    install -d -o postgres -g postgres "$PGDATA"
+    su postgres -c "$PGBIN/initdb -D '$PGDATA' --auth=trust -U postgres" >/dev/null
 fi
-chmod o+x "$ROOT" "$RUN"
-su postgres -c "$PGBIN/pg_ctl -D '$RUN/pgdata' -o '-p $PGPORT -k /tmp -c listen_addresses=127.0.0.1' -l '$RUN/pgdata/server.log' -w start" >/dev/null
+su postgres -c "$PGBIN/pg_ctl -D '$PGDATA' -o '-p $PGPORT -k /tmp -c listen_addresses=127.0.0.1' -l '$PGDATA/server.log' -w start" >/dev/null
 psql -U postgres -tAc "SELECT 1 FROM pg_database WHERE datname = 'laundry'" | grep -q 1 || psql -U postgres -qc "CREATE DATABASE laundry"
 psql -U postgres -d laundry -q -v ON_ERROR_STOP=1 -f "$ROOT/db/schema.sql"
 
@@ -46,6 +48,7 @@ pids+=($!)
 
 cat >"$RUN/nginx.conf" <<NGINX
 daemon off;
+user root;
 pid $RUN/nginx.pid;
 error_log $RUN/nginx-error.log;
 events {}
