@@ -66,21 +66,21 @@ Partial Class Laundry_UniformWashingVendorList
         fillGrid()
     End Sub
     Private Sub fillGrid()
-        Dim strRefDate As Date
-        Dim strCDateFrom As Date
-        Dim strCDateTo As Date
+        Dim refDate As Date
+        Dim fromDate As Date
+        Dim toDate As Date
         Dim DocNo As Integer
-        Dim strEntryDate As Date
+        Dim entryDate As Date
         Try
 
 
             If txtFRMdate.Value <> "" Then
-                If Not _genFun.ConvertToDate(txtFRMdate.Value, strCDateFrom, "dd/MM/yyyy") Then
+                If Not _genFun.ConvertToDate(txtFRMdate.Value, fromDate, "dd/MM/yyyy") Then
                     Throw New Exception("Invalid Transaction Date")
                 End If
             End If
             If txtTOdate.Value <> "" Then
-                If Not _genFun.ConvertToDate(txtTOdate.Value, strCDateTo, "dd/MM/yyyy") Then
+                If Not _genFun.ConvertToDate(txtTOdate.Value, toDate, "dd/MM/yyyy") Then
                     Throw New Exception("Invalid Transaction Date")
                 End If
             End If
@@ -88,14 +88,14 @@ Partial Class Laundry_UniformWashingVendorList
             If txtEntryDate.Value <> "" Then
                 ' An entry date search empties the shown transaction range.
                 txtFRMdate.Value = "" : txtTOdate.Value = ""
-                If Not _genFun.ConvertToDate(txtEntryDate.Value, strEntryDate, "dd/MM/yyyy") Then
+                If Not _genFun.ConvertToDate(txtEntryDate.Value, entryDate, "dd/MM/yyyy") Then
                     Throw New Exception("Invalid Entry Date")
                 End If
             End If
 
             If txtDateSearch.Value <> "" Then
                 txtFRMdate.Value = "" : txtTOdate.Value = ""
-                If Not _genFun.ConvertToDate(txtDateSearch.Value, strRefDate, "dd/MM/yyyy") Then
+                If Not _genFun.ConvertToDate(txtDateSearch.Value, refDate, "dd/MM/yyyy") Then
                     Throw New Exception("Invalid Reference Date")
                 End If
             End If
@@ -105,7 +105,7 @@ Partial Class Laundry_UniformWashingVendorList
 
             ' A blank or non-numeric document number becomes 0, and any date left unparsed is
             ' passed as the Date default.
-            _dt = _LaundryBLL.GetSearchGridUnifromIRVendor(strCDateFrom, strCDateTo, vendor, CInt(Val(txtDocNoSearch.Value)), strRefDate, strEntryDate)
+            _dt = _LaundryBLL.GetSearchGridUnifromIRVendor(fromDate, toDate, vendor, CInt(Val(txtDocNoSearch.Value)), refDate, entryDate)
 
 
             ' The panels are switched only when rows exist; otherwise they keep their previous
