@@ -69,7 +69,6 @@ Partial Class Laundry_UniformWashingVendorList
         Dim refDate As Date
         Dim fromDate As Date
         Dim toDate As Date
-        Dim DocNo As Integer
         Dim entryDate As Date
         Try
 
