@@ -104,7 +104,7 @@ Partial Class Laundry_UniformWashingVendorList
 
             ' A blank or non-numeric document number becomes 0, and any date left unparsed is
             ' passed as the Date default.
-            _dt = _LaundryBLL.GetSearchGridUnifromIRVendor(fromDate, toDate, vendor, CInt(Val(txtDocNoSearch.Value)), refDate, entryDate)
+            _dt = _LaundryBLL.GetSearchGridUniformIRVendor(fromDate, toDate, vendor, CInt(Val(txtDocNoSearch.Value)), refDate, entryDate)
 
 
             ' The panels are switched only when rows exist; otherwise they keep their previous

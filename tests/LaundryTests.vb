@@ -8,11 +8,11 @@ Public Class LaundryTests
         Dim bll As New LaundryBLL
         Dim docNos = Function(table As DataTable) table.Rows.Cast(Of DataRow).Select(Function(row) CInt(row("DocNo"))).ToArray()
         Dim search = Function(fromDate As Date, toDate As Date, vendor As String, docNo As Integer, refDate As Date, entryDate As Date)
-                         Dim table As DataTable = bll.GetSearchGridUnifromIRVendor(fromDate, toDate, vendor, docNo, refDate, entryDate)
+                         Dim table As DataTable = bll.GetSearchGridUniformIRVendor(fromDate, toDate, vendor, docNo, refDate, entryDate)
                          Return docNos(table).Where(Function(no) no > 5100 AndAlso no < 5104).ToArray()
                      End Function
 
-        Dim all As DataTable = bll.GetSearchGridUnifromIRVendor(Nothing, Nothing, "", 0, Nothing, Nothing)
+        Dim all As DataTable = bll.GetSearchGridUniformIRVendor(Nothing, Nothing, "", 0, Nothing, Nothing)
         Dim order As Integer() = docNos(all)
         Assert.Equal(order.OrderBy(Function(no) no), order)
         Assert.Equal({5101, 5102, 5103}, search(Nothing, Nothing, "", 0, Nothing, Nothing))
@@ -22,7 +22,7 @@ Public Class LaundryTests
 
         Assert.Equal({5101, 5102}, search(#3/10/2001#, #3/20/2001#, "", 0, Nothing, Nothing))
         Assert.Equal({5101, 5103}, search(Nothing, Nothing, "alpha", 0, Nothing, Nothing))
-        Assert.Equal({5102}, docNos(bll.GetSearchGridUnifromIRVendor(Nothing, Nothing, "", 5102, Nothing, Nothing)))
+        Assert.Equal({5102}, docNos(bll.GetSearchGridUniformIRVendor(Nothing, Nothing, "", 5102, Nothing, Nothing)))
         Assert.Equal({5103}, search(Nothing, Nothing, "", 0, #4/1/2001#, Nothing))
         Assert.Equal({5102}, search(Nothing, Nothing, "", 0, Nothing, #3/21/2001#))
         Assert.Empty(search(#3/10/2001#, #3/20/2001#, "alpha", 0, #4/1/2001#, Nothing))

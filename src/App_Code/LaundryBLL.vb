@@ -28,7 +28,7 @@ Public Class LaundryBLL
     ''' The vendor washing documents, ordered by document number. A date left at its default, a document
     ''' number of 0 and an empty vendor are not given and do not filter.
     ''' </summary>
-    Public Function GetSearchGridUnifromIRVendor(ByVal fromDate As Date, ByVal toDate As Date, ByVal vendor As String,
+    Public Function GetSearchGridUniformIRVendor(ByVal fromDate As Date, ByVal toDate As Date, ByVal vendor As String,
                                                  ByVal docNo As Integer, ByVal refDate As Date, ByVal entryDate As Date) As DataTable
         Const sql As String =
             "SELECT doc_no AS ""DocNo"", vendor_name AS ""VENDORNAME"", trans_type AS ""TransType""," &
