@@ -42,7 +42,7 @@ Partial Class Laundry_UniformWashingVendorList
                 txtVendorSearch.Value = ""
 
                 txtTOdate.Value = _genFun.GetDateString(Now.Date, "dd/MM/yyyy")
-                Dim backDay As Integer = New LaundryBLL().GetLaundryQueryBackdays(Trim(Session("HoCode")).ToString)
+                Dim backDay As Integer = New LaundryBLL().GetLaundryQueryBackdays(Trim(Session("HoCode")))
                 ' The setting is stored as a positive count, so it is negated to look back; 30
                 ' from 15/06 gives 16/05.
                 backDay = backDay * -1
@@ -157,7 +157,7 @@ Partial Class Laundry_UniformWashingVendorList
         txtVendorSearch.Value = ""
 
         txtTOdate.Value = _genFun.GetDateString(Now.Date, "dd/MM/yyyy")
-        Dim backDay As Integer = New LaundryBLL().GetLaundryQueryBackdays(Trim(Session("HoCode")).ToString)
+        Dim backDay As Integer = New LaundryBLL().GetLaundryQueryBackdays(Trim(Session("HoCode")))
         backDay = backDay * -1
         txtFRMdate.Value = _genFun.GetDateString(Now.Date.AddDays(backDay), "dd/MM/yyyy")
         hidFrmDate.Value = txtFRMdate.Value

@@ -316,7 +316,7 @@ Namespace ASP
             ctl.ID = "btnSearch"
             ctl.CssClass = "NewButton"
             CType(ctl, IAttributeAccessor).SetAttribute("Style", "margin-left: 5px; cursor: pointer")
-            ctl.TabIndex = CShort(19)
+            ctl.TabIndex = 19
             ctl.AccessKey = "R"
             ctl.Text = "Search[Alt+R]"
             ctl.Width = New Unit(90.0R, UnitType.Pixel)
@@ -333,7 +333,7 @@ Namespace ASP
             CType(ctl, IAttributeAccessor).SetAttribute("autocomplete", "off")
             ctl.CssClass = "NewButton"
             CType(ctl, IAttributeAccessor).SetAttribute("Style", "cursor: pointer;")
-            ctl.TabIndex = CShort(6)
+            ctl.TabIndex = 6
             ctl.AccessKey = "C"
             ctl.Width = New Unit(90.0R, UnitType.Pixel)
             ctl.Height = New Unit(29.0R, UnitType.Pixel)
