@@ -159,20 +159,15 @@ Namespace ASP
             CType(ctl, IAttributeAccessor).SetAttribute("style", "margin-top: -36px;position:absolute;  margin-left: 21%;" & vbCrLf & "                width: 45%;")
             Dim parser As IParserAccessor = CType(ctl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                <span id="""" class=""UserName"" style=""cursor: default; margin-left: 10px; font-size: 12px;" & vbCrLf & "                    padding-right: 5px; font-weight: bold;  "">From</span>" & vbCrLf & "                "))
-            Dim fromDate As HtmlInputText = Me.__BuildControltxtFRMdate()
-            parser.AddParsedSubObject(fromDate)
+            parser.AddParsedSubObject(Me.__BuildControltxtFRMdate())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                "))
-            Dim hiddenFromDate As HtmlInputHidden = Me.__BuildControlhidFrmDate()
-            parser.AddParsedSubObject(hiddenFromDate)
+            parser.AddParsedSubObject(Me.__BuildControlhidFrmDate())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                <span id="""" class=""UserName"" style=""cursor: default; margin-left: 10px; font-size: 12px;" & vbCrLf & "                    padding-right: 5px; font-weight: bold;   "">To</span>" & vbCrLf & "                "))
-            Dim toDate As HtmlInputText = Me.__BuildControltxtTOdate()
-            parser.AddParsedSubObject(toDate)
+            parser.AddParsedSubObject(Me.__BuildControltxtTOdate())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                "))
-            Dim hiddenToDate As HtmlInputHidden = Me.__BuildControlhidToDate()
-            parser.AddParsedSubObject(hiddenToDate)
+            parser.AddParsedSubObject(Me.__BuildControlhidToDate())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                "))
-            Dim searchDateButton As HtmlInputButton = Me.__BuildControlbtnSearchDate()
-            parser.AddParsedSubObject(searchDateButton)
+            parser.AddParsedSubObject(Me.__BuildControlbtnSearchDate())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
             Return ctl
         End Function
@@ -196,10 +191,8 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control5(ByVal __ctrl As HtmlTableCellCollection)
-            Dim titleCell As HtmlTableCell = Me.__BuildControl__control6()
-            __ctrl.Add(titleCell)
-            Dim toolCell As HtmlTableCell = Me.__BuildControl__control7()
-            __ctrl.Add(toolCell)
+            __ctrl.Add(Me.__BuildControl__control6())
+            __ctrl.Add(Me.__BuildControl__control7())
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -211,8 +204,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control3(ByVal __ctrl As HtmlTableRowCollection)
-            Dim row As HtmlTableRow = Me.__BuildControl__control4()
-            __ctrl.Add(row)
+            __ctrl.Add(Me.__BuildControl__control4())
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -415,11 +407,9 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control11(ByVal __ctrl As Control)
-            Dim firstLiteral As DataBoundLiteralControl = Me.__BuildControl__control12()
             Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
-            parser.AddParsedSubObject(firstLiteral)
-            Dim secondLiteral As DataBoundLiteralControl = Me.__BuildControl__control13()
-            parser.AddParsedSubObject(secondLiteral)
+            parser.AddParsedSubObject(Me.__BuildControl__control12())
+            parser.AddParsedSubObject(Me.__BuildControl__control13())
             __ctrl.SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__Render__control11))
         End Sub
 
@@ -453,8 +443,7 @@ Namespace ASP
             ctl.ID = "divRpt"
             Dim parser As IParserAccessor = CType(ctl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                    "))
-            Dim list As Repeater = Me.__BuildControlrptList()
-            parser.AddParsedSubObject(list)
+            parser.AddParsedSubObject(Me.__BuildControlrptList())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                "))
             Return ctl
         End Function
@@ -476,46 +465,34 @@ Namespace ASP
             Dim ctl As HtmlTableCell = New HtmlTableCell("td")
             Dim parser As IParserAccessor = CType(ctl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim docNoSearch As HtmlInputText = Me.__BuildControltxtDocNoSearch()
-            parser.AddParsedSubObject(docNoSearch)
+            parser.AddParsedSubObject(Me.__BuildControltxtDocNoSearch())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim dateSearch As HtmlInputText = Me.__BuildControltxtDateSearch()
-            parser.AddParsedSubObject(dateSearch)
+            parser.AddParsedSubObject(Me.__BuildControltxtDateSearch())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim entryDate As HtmlInputText = Me.__BuildControltxtEntryDate()
-            parser.AddParsedSubObject(entryDate)
+            parser.AddParsedSubObject(Me.__BuildControltxtEntryDate())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim vendorSearch As HtmlInputText = Me.__BuildControltxtVendorSearch()
-            parser.AddParsedSubObject(vendorSearch)
+            parser.AddParsedSubObject(Me.__BuildControltxtVendorSearch())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim vendorActiveList As HtmlInputHidden = Me.__BuildControltxtVendorActiveListSearch()
-            parser.AddParsedSubObject(vendorActiveList)
+            parser.AddParsedSubObject(Me.__BuildControltxtVendorActiveListSearch())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim vendorHideList As HtmlInputHidden = Me.__BuildControltxtVendorHideListSearch()
-            parser.AddParsedSubObject(vendorHideList)
+            parser.AddParsedSubObject(Me.__BuildControltxtVendorHideListSearch())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim searchButton As Button = Me.__BuildControlbtnSearch()
-            parser.AddParsedSubObject(searchButton)
+            parser.AddParsedSubObject(Me.__BuildControlbtnSearch())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim clearButton As Button = Me.__BuildControlbtnClear()
-            parser.AddParsedSubObject(clearButton)
+            parser.AddParsedSubObject(Me.__BuildControlbtnClear())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
-            Dim initField As HtmlInputHidden = Me.__BuildControlTxtInit()
-            parser.AddParsedSubObject(initField)
+            parser.AddParsedSubObject(Me.__BuildControlTxtInit())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                <table style=""width: 100%;"">" & vbCrLf & "                                    <tr>" & vbCrLf & "                                        <td>" & vbCrLf & "                                            <div>" & vbCrLf & "                                                "))
-            Dim listDiv As HtmlGenericControl = Me.__BuildControldivRpt()
-            parser.AddParsedSubObject(listDiv)
+            parser.AddParsedSubObject(Me.__BuildControldivRpt())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                "))
-            Dim infoDivision As HtmlGenericControl = Me.__BuildControlinfodiv()
-            parser.AddParsedSubObject(infoDivision)
+            parser.AddParsedSubObject(Me.__BuildControlinfodiv())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            </div>" & vbCrLf & "                                        </td>" & vbCrLf & "                                    </tr>" & vbCrLf & "                                </table>" & vbCrLf & "                                " & vbCrLf & "                            "))
             Return ctl
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control8(ByVal __ctrl As HtmlTableCellCollection)
-            Dim cell As HtmlTableCell = Me.__BuildControl__control9()
-            __ctrl.Add(cell)
+            __ctrl.Add(Me.__BuildControl__control9())
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -532,17 +509,13 @@ Namespace ASP
         Private Sub __BuildControl__control2(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
-            Dim counterChange As HtmlInputText = Me.__BuildControlbtnCounterChange()
-            parser.AddParsedSubObject(counterChange)
+            parser.AddParsedSubObject(Me.__BuildControlbtnCounterChange())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "               "))
-            Dim resultEntry As HtmlGenericControl = Me.__BuildControlDivResultEntry()
-            parser.AddParsedSubObject(resultEntry)
+            parser.AddParsedSubObject(Me.__BuildControlDivResultEntry())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            <div id=""DivDashBoardOP"" class=""LGShadow"" style=""width: 99%;box-sizing:border-box; "">" & vbCrLf & "                <h1>" & vbCrLf & "                    "))
-            Dim headerTable As HtmlTable = Me.__BuildControlTable1()
-            parser.AddParsedSubObject(headerTable)
+            parser.AddParsedSubObject(Me.__BuildControlTable1())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                </h1>" & vbCrLf & "                <div>" & vbCrLf & "                    <table style=""width: 100%;"">" & vbCrLf & "                        "))
-            Dim searchRow As HtmlTableRow = Me.__BuildControlSearchROW()
-            parser.AddParsedSubObject(searchRow)
+            parser.AddParsedSubObject(Me.__BuildControlSearchROW())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    </table>" & vbCrLf & "                   </div>" & vbCrLf & "            </div>" & vbCrLf & "        "))
         End Sub
 
@@ -560,8 +533,7 @@ Namespace ASP
         Private Sub __BuildControlContent2(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "   " & vbCrLf & "    <div id=""divLoadStatus"" class=""divLoadStatus"" style=""display: none;"">" & vbCrLf & "        Refreshing....</div>" & vbCrLf & "   "))
-            Dim panel As UpdatePanel = Me.__BuildControlUpdatePanel2()
-            parser.AddParsedSubObject(panel)
+            parser.AddParsedSubObject(Me.__BuildControlUpdatePanel2())
             parser.AddParsedSubObject(New LiteralControl(vbCrLf))
         End Sub
 
